@@ -53,6 +53,7 @@ Public Class Form1
         Else
             MkDir("C:\F&F_commander")
         End If
+        DateTimeSet()
         ToolDate1.Text = dateget
         ' Both copy flags start False; the copy menu handlers set exactly one of them before
         ' CheckForSelect.
@@ -280,9 +281,9 @@ Public Class Form1
     End Sub
 
     Private Sub RenameFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenameFileToolStripMenuItem.Click
-        ' RenFiles is set before the selection check, so it is already True even when the message
-        ' is shown instead of the dialog.
+        ' Exactly one of RenFiles and RenFolders is True when FormRename opens.
         RenFiles = True
+        RenFolders = False
         ' FileList.Text is empty when no file is selected; this is the only guard before
         ' FormRename opens.
         If FileList.Text = "" Then
@@ -294,6 +295,7 @@ Public Class Form1
 
     Private Sub OptOnceRenameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptOnceRenameToolStripMenuItem.Click
         RenFiles = True
+        RenFolders = False
         If FileList.Text = "" Then
             MsgBox("За да се преименува файл, трябва да се избере файл от списъка!", MsgBoxStyle.Exclamation, "F&F Commander")
         Else
@@ -302,8 +304,7 @@ Public Class Form1
     End Sub
 
     Private Sub OptRenameFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptRenameFolderToolStripMenuItem.Click
-        ' RenFolders is set before the selection check, so it is already True even when the
-        ' message is shown instead of the dialog.
+        RenFiles = False
         RenFolders = True
         If FolderList.Text = "" Then
             MsgBox("За да се преименува папка, трябва да се избере папка от списъка!", MsgBoxStyle.Exclamation, "F&F Commander")
@@ -338,6 +339,7 @@ Public Class Form1
     End Sub
 
     Private Sub RenameFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenameFolderToolStripMenuItem.Click
+        RenFiles = False
         RenFolders = True
         If FolderList.Text = "" Then
             MsgBox("За да се преименува папка, трябва да се избере папка от списъка!", MsgBoxStyle.Exclamation, "F&F Commander")

@@ -2,8 +2,6 @@ Public Class FormRename
 
     Private Sub FormRename_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' The flags are checked separately, so if both are set the folder texts replace the file
-        ' texts.
         If RenFiles = True Then
             Label1.Text = "Текущо име на файл:"
             lblNowName.Text = Form1.FileList.Text
@@ -56,7 +54,6 @@ Public Class FormRename
 
         ' An empty name is ignored silently, with no message.
         If txtSetNewName.Text <> "" Then
-            ' Both renames run if both flags are set.
             If RenFiles = True Then
                 RenameFile()
             End If

@@ -109,8 +109,8 @@ Module Module1
             objDirectory.GetDirectories()
             GetDirList = ""
             For Each objDirectory In arrDirInfo
-                Form1.FolderList.Items.Add(objDirectory.ToString)
-                GetDirList = GetDirList & vbNewLine & objDirectory.ToString
+                Form1.FolderList.Items.Add(objDirectory.Name)
+                GetDirList = GetDirList & vbNewLine & objDirectory.Name
             Next
             ' The counts come from the list items, so they are refreshed after the lists change.
             CountDir_and_Files()
@@ -130,7 +130,7 @@ Module Module1
             Dim arrDirInfo() As DirectoryInfo = _
             objDirectory.GetDirectories()
             For Each objDirectory In arrDirInfo
-                FormCopy.FolderList3.Items.Add(objDirectory.ToString)
+                FormCopy.FolderList3.Items.Add(objDirectory.Name)
             Next
         End If
     End Function
@@ -258,12 +258,12 @@ Module Module1
 
             For Each objDirectory In arrDirInfo
 
-                Form1.FolderList.Items.Add(objDirectory.ToString)
-                Form1.FolderList2.Items.Add(objDirectory.ToString)
+                Form1.FolderList.Items.Add(objDirectory.Name)
+                Form1.FolderList2.Items.Add(objDirectory.Name)
                 ' HideDirList keeps the full folder list. SearchDir filters from it, so each
                 ' search starts from all folders rather than from the last result.
-                Form1.HideDirList.Items.Add(objDirectory.ToString)
-                GetDirList = GetDirList & vbNewLine & objDirectory.ToString
+                Form1.HideDirList.Items.Add(objDirectory.Name)
+                GetDirList = GetDirList & vbNewLine & objDirectory.Name
 
             Next
             Form1.txtTarget.Text = targetf
@@ -290,7 +290,7 @@ Module Module1
 
             For Each objDirectory In arrDirInfo
 
-                FormCopy.FolderList3.Items.Add(objDirectory.ToString)
+                FormCopy.FolderList3.Items.Add(objDirectory.Name)
             Next
             FormCopy.txtTarget2.Text = targetfNew
         Else
@@ -338,12 +338,12 @@ Module Module1
          objDirectory.GetFiles(FileTypes)
         GetFileList = ""
         For Each fileinfo In arrDirInfo
-            Form1.FileList.Items.Add(fileinfo.ToString)
-            Form1.FileList2.Items.Add(fileinfo.ToString)
+            Form1.FileList.Items.Add(fileinfo.Name)
+            Form1.FileList2.Items.Add(fileinfo.Name)
             ' HideFileList keeps the full file list for this folder and filter, and SearchFile
             ' reads from it.
-            Form1.HideFileList.Items.Add(fileinfo.ToString)
-            GetFileList = GetFileList & vbNewLine & fileinfo.ToString
+            Form1.HideFileList.Items.Add(fileinfo.Name)
+            GetFileList = GetFileList & vbNewLine & fileinfo.Name
         Next
         CountDir_and_Files()
         Form1.ToolDate1.Text = ""
@@ -743,7 +743,7 @@ Module Module1
                     Case Is = vbYes
                         ' Files go to the recycle bin with error dialogs only. Folders, below, use
                         ' AllDialogs, so Windows shows its own progress and confirmation for them.
-                        My.Computer.FileSystem.DeleteFile( _
+                        FileIO.FileSystem.DeleteFile( _
                              targetf & "\" & Form1.FileList.Text, _
                               Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, _
                              Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
