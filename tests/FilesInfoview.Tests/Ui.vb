@@ -8,12 +8,13 @@ Friend Module Ui
     Private ReadOnly Seen As New HashSet(Of Form)
     Private Worker As Thread
     Private Count As Integer
+    Private AnswerFailure As Exception
     ''' <summary>The working folder of the tests; it holds the stand-in C:/F&amp;F_commander.</summary>
     Public Root As String
     ''' <summary>The texts of the message boxes shown during the running test.</summary>
     Public ReadOnly Messages As New List(Of String)
 
-    Public ReadOnly Property F As Files_Info_view.Form1
+    Public ReadOnly Property F As Form1
         Get
             Return Files_Info_view.My.MyProject.Forms.Form1
         End Get
@@ -36,9 +37,12 @@ Friend Module Ui
         Work.Add(Sub()
                      Try
                          If Root Is Nothing Then Start()
+                         If Not F.Visible Then F.Show()
                          Messages.Clear()
                          Pending.Clear()
+                         AnswerFailure = Nothing
                          body()
+                         If AnswerFailure IsNot Nothing Then failure = AnswerFailure
                      Catch ex As Exception
                          failure = ex
                      End Try
@@ -53,24 +57,30 @@ Friend Module Ui
         Directory.CreateDirectory(Path.Combine(Root, "C:", "F&F_commander"))
         Environment.CurrentDirectory = Root
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler timer.Tick, AddressOf Tick
+        AddHandler timer.Tick, AddressOf OnTimer
         timer.Start()
-        F.Show()
-        Application.DoEvents()
     End Sub
 
     ''' <summary>
-    ''' Hands each newly shown window to the next queued answer, or closes it when none is queued,
-    ''' and keeps the text of every message box.
+    ''' Hands each shown window to the next queued answer, or closes it when none is queued, and
+    ''' keeps the text of every message box. A window that is still open after its answer gets the
+    ''' next one.
     ''' </summary>
-    Private Sub Tick(sender As Object, e As EventArgs)
-        Seen.RemoveWhere(Function(w) Not w.Visible)
+    Private Sub OnTimer(sender As Object, e As EventArgs)
         For Each w As Form In Application.OpenForms
             If w IsNot F AndAlso w.Visible AndAlso Seen.Add(w) Then
                 Dim text = w.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If text IsNot Nothing Then Messages.Add(text.GetValue(w))
                 Dim answer As Action(Of Form) = If(Pending.Count > 0, Pending.Dequeue(), Sub(x) x.Close())
-                w.BeginInvoke(Sub() answer(w))
+                w.BeginInvoke(Sub()
+                                  Try
+                                      answer(w)
+                                  Catch ex As Exception
+                                      AnswerFailure = ex
+                                      w.Close()
+                                  End Try
+                                  Seen.Remove(w)
+                              End Sub)
                 Exit For
             End If
         Next
@@ -88,22 +98,65 @@ Friend Module Ui
         Return Sub(w) w.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
     End Function
 
+    ''' <summary>An answer for FormCopy: browse to dir, then copy.</summary>
+    Public Function CopyInto(dir As String) As Action(Of Form)
+        Return Sub(w)
+                   Browse(DirectCast(w, FormCopy), dir)
+                   DirectCast(w, FormCopy).btnCopy.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>In FormCopy: drive "/", then a click on each folder down to dir.</summary>
+    Public Sub Browse(copy As FormCopy, dir As String)
+        copy.DriversList2.SelectedItem = "/"
+        For Each part In dir.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
+            Click(copy.FolderList3, part)
+        Next
+    End Sub
+
+    ''' <summary>An answer for FormRename: types the new name and renames.</summary>
+    Public Function NewName(name As String) As Action(Of Form)
+        Return Sub(w)
+                   DirectCast(w, FormRename).txtSetNewName.Text = name
+                   DirectCast(w, FormRename).btnRename.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>An answer for FormMultipleR: base name, start index, position and separator.</summary>
+    Public Function Batch(name As String, start As Integer, position As Integer, separator As Integer) As Action(Of Form)
+        Return Sub(w)
+                   Dim batchForm = DirectCast(w, FormMultipleR)
+                   batchForm.txtMainName.Text = name
+                   batchForm.txtIndexStartAt.Value = start
+                   batchForm.comboPositionI.SelectedIndex = position
+                   batchForm.comboSeprationI.SelectedIndex = separator
+                   batchForm.btnSetNames.PerformClick()
+               End Sub
+    End Function
+
     ''' <summary>
-    ''' Makes a new folder under Root holding these entries (a name ending in "/" is a folder, a
-    ''' file holds its own name) and opens it as a user would: drive "/", then a double-click on
-    ''' each folder on the way.
+    ''' Makes a new folder under Root holding these entries: a name ending in "/" is a folder, a
+    ''' file holds its own name.
     ''' </summary>
-    Public Function Open(ParamArray entries() As String) As String
+    Public Function Make(ParamArray entries() As String) As String
         Count += 1
         Dim dir = Path.Combine(Root, "t" & Count)
         Directory.CreateDirectory(dir)
         For Each entry In entries
-            If entry.EndsWith("/") Then
-                Directory.CreateDirectory(Path.Combine(dir, entry))
-            Else
-                File.WriteAllText(Path.Combine(dir, entry), entry)
-            End If
+            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(dir, entry)))
+            If Not entry.EndsWith("/") Then File.WriteAllText(Path.Combine(dir, entry), entry)
         Next
+        Return dir
+    End Function
+
+    ''' <summary>
+    ''' Opens dir as a user would, with all types shown and nothing ticked: drive "/", then a
+    ''' double-click on each folder on the way.
+    ''' </summary>
+    Public Function Go(dir As String) As String
+        F.FileTypeList.SelectedIndex = 0
+        F.CheckBox1.Checked = False
+        F.CheckBox2.Checked = False
         F.DriversList.SelectedIndex = -1
         F.DriversList.SelectedItem = "/"
         For Each part In dir.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
@@ -112,12 +165,49 @@ Friend Module Ui
         Return dir
     End Function
 
+    Public Function Open(ParamArray entries() As String) As String
+        Return Go(Make(entries))
+    End Function
+
     Public Sub DoubleClick(folder As String)
         F.FolderList.SelectedItem = folder
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.FolderList, {EventArgs.Empty})
+        Raise(F.FolderList, "OnDoubleClick", EventArgs.Empty)
     End Sub
 
+    ''' <summary>Selects the item and clicks it, as in FormCopy's folder list.</summary>
+    Public Sub Click(list As ListBox, item As String)
+        list.SelectedItem = item
+        Raise(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+    End Sub
+
+    Private Sub Raise(control As Control, method As String, args As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>Ticks these items of a checked list.</summary>
+    Public Sub Tick(list As CheckedListBox, ParamArray names() As String)
+        For Each name In names
+            list.SetItemChecked(list.Items.IndexOf(name), True)
+        Next
+    End Sub
+
+    ''' <summary>Makes a file of this many bytes.</summary>
+    Public Sub Sized(file As String, bytes As Long)
+        Using stream = IO.File.Create(file)
+            stream.SetLength(bytes)
+        End Using
+    End Sub
+
+    ''' <summary>A path as the program writes it, with "/" for its "\".</summary>
+    Public Function Slash(path As String) As String
+        Return path.Replace("\"c, "/"c)
+    End Function
+
     Public Function Items(list As ListBox) As String()
-        Return list.Items.Cast(Of String)().OrderBy(Function(s) s).ToArray()
+        Return list.Items.Cast(Of String)().OrderBy(Function(s) s, StringComparer.Ordinal).ToArray()
+    End Function
+
+    Public Function Entries(dir As String) As String()
+        Return Directory.GetFileSystemEntries(dir).Select(AddressOf Path.GetFileName).OrderBy(Function(s) s, StringComparer.Ordinal).ToArray()
     End Function
 End Module
