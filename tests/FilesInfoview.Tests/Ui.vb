@@ -63,8 +63,8 @@ Friend Module Ui
 
     ''' <summary>
     ''' Hands each shown window to the next queued answer, or closes it when none is queued, and
-    ''' keeps the text of every message box. A window that is still open after its answer gets the
-    ''' next one.
+    ''' keeps the text of every message box (Mono's message box form holds it in msgbox_text). A
+    ''' window that is still open after its answer gets the next one.
     ''' </summary>
     Private Sub OnTimer(sender As Object, e As EventArgs)
         For Each w As Form In Application.OpenForms
