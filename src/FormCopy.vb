@@ -89,6 +89,10 @@ Public Class FormCopy
             e.Handled = True
         End If
 
+        If Asc(e.KeyChar) = 63 Then ' за въпросителен знак (?) 
+            e.Handled = True
+        End If
+
         If Asc(e.KeyChar) = 92 Then  ' за обратната наклонена черта (\) 
             e.Handled = True
         End If

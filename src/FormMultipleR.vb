@@ -30,7 +30,7 @@ Public Class FormMultipleR
         comboSeprationI.Items.Add("=")
         comboSeprationI.Items.Add("_")
         comboSeprationI.Items.Add("%")
-        comboSeprationI.Items.Add("?")
+        comboSeprationI.Items.Add("#")
         comboSeprationI.Items.Add("@")
         comboSeprationI.Items.Add("~")
         comboSeprationI.Items.Add("$")
@@ -54,7 +54,7 @@ Public Class FormMultipleR
     End Sub
 
     Private Sub txtMainName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMainName.KeyPress
-        'NO " * / : < > \ |
+        'NO " * / : < > ? \ |
         If Asc(e.KeyChar) = 34 Then
             e.Handled = True
         End If
@@ -71,6 +71,9 @@ Public Class FormMultipleR
             e.Handled = True
         End If
         If Asc(e.KeyChar) = 62 Then
+            e.Handled = True
+        End If
+        If Asc(e.KeyChar) = 63 Then
             e.Handled = True
         End If
         If Asc(e.KeyChar) = 92 Then

@@ -23,7 +23,7 @@ Public Class FormRename
     ''' Same filter as FormMultipleR: setting Handled drops the typed character.
     ''' </summary>
     Private Sub txtSetNewName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSetNewName.KeyPress
-        'NO " * / : < > \ |
+        'NO " * / : < > ? \ |
         If Asc(e.KeyChar) = 34 Then
             e.Handled = True
         End If
@@ -40,6 +40,9 @@ Public Class FormRename
             e.Handled = True
         End If
         If Asc(e.KeyChar) = 62 Then
+            e.Handled = True
+        End If
+        If Asc(e.KeyChar) = 63 Then
             e.Handled = True
         End If
         If Asc(e.KeyChar) = 92 Then

@@ -252,8 +252,12 @@ Module Module1
 
             objDirectory = New DirectoryInfo(targetf)
 
+            ' A folder that cannot be read is reported rather than shown as empty. Err is cleared
+            ' first, since SetFileType can leave behind an error that it skipped.
+            Err.Clear()
             Dim arrDirInfo() As DirectoryInfo = _
             objDirectory.GetDirectories()
+            If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, "F&F Commander")
             GetDirList = ""
 
             For Each objDirectory In arrDirInfo
@@ -492,37 +496,42 @@ Module Module1
             For i = 0 To Form1.FileList2.Items.Count - 1
 
                 If Form1.FileList2.GetItemChecked(i) Then
+                    Try
 
-                    targetFromCopy = targetf & "\" & Form1.FileList2.Items.Item(i)
+                        targetFromCopy = targetf & "\" & Form1.FileList2.Items.Item(i)
 
-                    fullPath = targetf & "\" & Form1.FileList2.Items.Item(i)
-                    Dim FileName As String = System.IO.Path.GetFileName(fullPath)
+                        fullPath = targetf & "\" & Form1.FileList2.Items.Item(i)
+                        Dim FileName As String = System.IO.Path.GetFileName(fullPath)
 
-                    targetToCopy = targetSelect & "\" & FileName
-                    ' An existing file is never overwritten. The copy gets a CopyOf(n) prefix
-                    ' instead.
-                    If Not System.IO.File.Exists(targetToCopy) Then
-                        File.Copy(targetFromCopy, targetToCopy)
-                        CountCopyFiles = CountCopyFiles + 1
-                    Else
-                        Dim No As Integer = 0
-                        ' Setting a back by one on each pass holds it at 1, so this loop does not
-                        ' stop after ten passes. It runs until No reaches the first free
-                        ' CopyOf(No) name: CopyOf(1)a.txt, then CopyOf(2)a.txt, and so on.
-                        For a = 1 To 10
-                            a = a - 1
-                            No = No + 1
-                            If Not File.Exists((targetSelect & "\CopyOf(" & No & ")" & FileName)) Then
+                        targetToCopy = targetSelect & "\" & FileName
+                        ' An existing file is never overwritten. The copy gets a CopyOf(n) prefix
+                        ' instead.
+                        If Not System.IO.File.Exists(targetToCopy) Then
+                            File.Copy(targetFromCopy, targetToCopy)
+                            CountCopyFiles = CountCopyFiles + 1
+                        Else
+                            Dim No As Integer = 0
+                            ' Setting a back by one on each pass holds it at 1, so this loop does not
+                            ' stop after ten passes. It runs until No reaches the first free
+                            ' CopyOf(No) name: CopyOf(1)a.txt, then CopyOf(2)a.txt, and so on.
+                            For a = 1 To 10
+                                a = a - 1
+                                No = No + 1
+                                If Not File.Exists((targetSelect & "\CopyOf(" & No & ")" & FileName)) Then
 
-                                targetToCopy = targetSelect & "\CopyOf(" & No & ")" & FileName
-                                System.IO.File.Copy(targetFromCopy, targetToCopy)
-                                Exit For
+                                    targetToCopy = targetSelect & "\CopyOf(" & No & ")" & FileName
+                                    System.IO.File.Copy(targetFromCopy, targetToCopy)
+                                    Exit For
 
-                            End If
-                        Next
-                        CountCopyFiles = CountCopyFiles + 1
+                                End If
+                            Next
+                            CountCopyFiles = CountCopyFiles + 1
 
-                    End If
+                        End If
+                    Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                        ' A locked or unreadable item is reported and skipped, and the copy goes on.
+                        MsgBox(ex.Message, MsgBoxStyle.Critical, "F&F Commander")
+                    End Try
                 End If
             Next
             If CountCopyFiles > 0 Then
@@ -552,37 +561,42 @@ Module Module1
             For i = 0 To Form1.FolderList2.Items.Count - 1
 
                 If Form1.FolderList2.GetItemChecked(i) Then
+                    Try
 
-                    targetFromCopy = targetf & "\" & Form1.FolderList2.Items.Item(i)
+                        targetFromCopy = targetf & "\" & Form1.FolderList2.Items.Item(i)
 
-                    fullPath = targetf & "\" & Form1.FolderList2.Items.Item(i)
-                    Dim FileName As String = System.IO.Path.GetFileName(fullPath)
+                        fullPath = targetf & "\" & Form1.FolderList2.Items.Item(i)
+                        Dim FileName As String = System.IO.Path.GetFileName(fullPath)
 
-                    targetToCopy = targetSelect & "\" & FileName
-                    If Not System.IO.Directory.Exists(targetToCopy) Then
+                        targetToCopy = targetSelect & "\" & FileName
+                        If Not System.IO.Directory.Exists(targetToCopy) Then
 
-                        ' Overwrite True is passed, but this line is reached only when the target
-                        ' name is free.
-                        My.Computer.FileSystem.CopyDirectory(targetFromCopy, targetToCopy, True)
-                        CountCopyFiles = CountCopyFiles + 1
-                    Else
-                        Dim No As Integer = 0
-                        ' This uses the same counter trick as for files. The loop ends only at
-                        ' Exit For, once a folder named CopyOf(No)… is free.
-                        For a = 1 To 10
-                            a = a - 1
-                            No = No + 1
-                            If Not System.IO.Directory.Exists((targetSelect & "\CopyOf(" & No & ")" & FileName)) Then
+                            ' Overwrite True is passed, but this line is reached only when the target
+                            ' name is free.
+                            My.Computer.FileSystem.CopyDirectory(targetFromCopy, targetToCopy, True)
+                            CountCopyFiles = CountCopyFiles + 1
+                        Else
+                            Dim No As Integer = 0
+                            ' This uses the same counter trick as for files. The loop ends only at
+                            ' Exit For, once a folder named CopyOf(No)… is free.
+                            For a = 1 To 10
+                                a = a - 1
+                                No = No + 1
+                                If Not System.IO.Directory.Exists((targetSelect & "\CopyOf(" & No & ")" & FileName)) Then
 
-                                targetToCopy = targetSelect & "\CopyOf(" & No & ")" & FileName
-                                My.Computer.FileSystem.CopyDirectory(targetFromCopy, targetToCopy, True)
-                                Exit For
+                                    targetToCopy = targetSelect & "\CopyOf(" & No & ")" & FileName
+                                    My.Computer.FileSystem.CopyDirectory(targetFromCopy, targetToCopy, True)
+                                    Exit For
 
-                            End If
-                        Next
-                        CountCopyFiles = CountCopyFiles + 1
+                                End If
+                            Next
+                            CountCopyFiles = CountCopyFiles + 1
 
-                    End If
+                        End If
+                    Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                        ' A locked or unreadable item is reported and skipped, and the copy goes on.
+                        MsgBox(ex.Message, MsgBoxStyle.Critical, "F&F Commander")
+                    End Try
                 End If
             Next
             If CountCopyFiles > 0 Then
@@ -615,7 +629,7 @@ Module Module1
             Case Is = 7
                 sepration = "%"
             Case Is = 8
-                sepration = "?"
+                sepration = "#"
             Case Is = 9
                 sepration = "@"
             Case Is = 10
@@ -859,7 +873,14 @@ Module Module1
             If System.IO.Directory.Exists(Path2) Then
                 Dim dinfo As New System.IO.DirectoryInfo(Path2)
                 ' AllDirectories adds up every file in the whole subtree.
-                Dim _files() As System.IO.FileInfo = dinfo.GetFiles("*.*", System.IO.SearchOption.AllDirectories)
+                Dim _files() As System.IO.FileInfo
+                Try
+                    _files = dinfo.GetFiles("*.*", System.IO.SearchOption.AllDirectories)
+                Catch ex As UnauthorizedAccessException
+                    ' A subfolder that cannot be read leaves no size to show, so the reason is shown.
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "F&F Commander")
+                    Exit Function
+                End Try
                 Dim totalsize_of_dir As Long = 0
                 For Each _file As System.IO.FileInfo In _files
                     totalsize_of_dir += _file.Length
@@ -1003,13 +1024,13 @@ Module Module1
         System.Windows.Forms.Clipboard.SetText(Form1.FileList.SelectedItem)
     End Function
     Public Function CopySubDirName() As Integer
-        ' The trailing "/" makes GetDirectoryName return targetf itself rather than its parent.
-        ' targetf keeps the added "/" afterwards.
-        targetf = targetf & "/"
+        ' The trailing "/" makes GetDirectoryName return targetf itself rather than its parent;
+        ' GetFileName then keeps only the folder's name. targetf itself is left as it is.
+        Dim subDir As String = targetf & "/"
 
         Dim folderName As String
 
-        folderName = System.IO.Path.GetDirectoryName(targetf)
+        folderName = System.IO.Path.GetFileName(System.IO.Path.GetDirectoryName(subDir))
 
 
         System.Windows.Forms.Clipboard.SetText(folderName)
@@ -1063,7 +1084,7 @@ Module Module1
         For i = 0 To counts
             itm = Form1.HideDirList.Items(i)
             If InStr(itm.ToLower, SearchText.ToLower) <> 0 Then
-                Form1.HideFileList.SelectedIndex = i
+                Form1.HideDirList.SelectedIndex = i
                 Form1.FolderList.Items.Add(itm)
                 Form1.FolderList2.Items.Add(itm)
                 Form1.txtSearch.ForeColor = Color.Black

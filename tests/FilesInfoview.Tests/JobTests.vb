@@ -69,7 +69,7 @@ Public Class JobTests
     <Fact>
     Public Sub FolderSizeAutomaticAndInKilobytes()
         Run(Sub()
-                Dim dir = Make("a/sub/")
+                Dim dir = Make("a/sub/", "b/shut/")
                 Sized(Path.Combine(dir, "a", "x"), 1048576)
                 Sized(Path.Combine(dir, "a", "sub", "y"), 2097152)
                 Go(dir)
@@ -80,6 +80,12 @@ Public Class JobTests
                 Assert.Equal(dir & "/a", Slash(F.Label05.Text))
                 F.SizeOption.SelectedIndex = 1
                 F.ShowFolderSizeToolStripMenuItem.PerformClick()
+                Assert.Equal(FormatNumber(3072, 2) & " KB", F.Label5.Text)
+                ' A subfolder that cannot be read is reported, and the last size stays.
+                chmod(Path.Combine(dir, "b", "shut"), 0)
+                F.FolderList.SelectedItem = "b"
+                Unprivileged(Sub() F.Button1.PerformClick())
+                Assert.Contains("shut", Assert.Single(Messages))
                 Assert.Equal(FormatNumber(3072, 2) & " KB", F.Label5.Text)
             End Sub)
     End Sub
@@ -137,7 +143,7 @@ Public Class JobTests
     <Fact>
     Public Sub CopyTickedFilesAndFoldersIntoAPickedFolder()
         Run(Sub()
-                Dim dir = Open("a.txt", "b.txt", "c.txt", "d/x.txt", "e/", "to/")
+                Dim dir = Open("a.txt", "b.txt", "c.txt", "d/x.txt", "e/", "to/", "more/")
                 Tick(F.FileList2, "a.txt", "b.txt")
                 Answer(CopyInto(dir & "/to"), Press("OK"))
                 F.OptCopyFileToolStripMenuItem1.PerformClick()
@@ -149,6 +155,21 @@ Public Class JobTests
                 Assert.Equal(2, Messages.Count)
                 Assert.StartsWith("2 файла са копирани в папка: ", Messages(0))
                 Assert.StartsWith("2 папка/ите са копирани в папка: ", Messages(1))
+                ' A file that cannot be read is reported and skipped, in a ticked folder too.
+                Messages.Clear()
+                chmod(dir & "/c.txt", 0)
+                chmod(dir & "/d/x.txt", 0)
+                Tick(F.FileList2, "a.txt", "c.txt")
+                Answer(CopyInto(dir & "/more"))
+                Unprivileged(Sub() F.OptCopyFileToolStripMenuItem1.PerformClick())
+                Tick(F.FolderList2, "d", "e")
+                Answer(CopyInto(dir & "/more"))
+                Unprivileged(Sub() F.OptCopyFolderToolStripMenuItem1.PerformClick())
+                Assert.Equal({"a.txt", "d", "e"}, Entries(dir & "/more"))
+                Assert.Equal(4, Messages.Count)
+                Assert.Contains("c.txt", Messages(0))
+                Assert.StartsWith("1 файла са копирани в папка: ", Messages(1))
+                Assert.StartsWith("1 папка/ите са копирани в папка: ", Messages(3))
             End Sub)
     End Sub
 
@@ -181,6 +202,18 @@ Public Class JobTests
                 Dim expected = {"Photo-1" & Path.GetExtension(ticked(0)), "Photo-2" & Path.GetExtension(ticked(1)), "b.txt"}
                 Assert.Equal(expected.OrderBy(Function(s) s, StringComparer.Ordinal), Entries(dir))
                 Assert.Equal(expected.OrderBy(Function(s) s, StringComparer.Ordinal), Items(F.FileList))
+                ' A typed "?" is dropped, and separator 8 gives a name that Windows takes too.
+                Dim typed As New KeyPressEventArgs("?"c)
+                F.CheckBox1.Checked = True
+                Answer(Press("Yes"),
+                       Sub(w)
+                           Raise(DirectCast(w, FormMultipleR).txtMainName, "OnKeyPress", typed)
+                           Batch("Photo", 1, 0, 8)(w)
+                       End Sub)
+                F.OptRenameFileToolStripMenuItem.PerformClick()
+                Assert.True(typed.Handled)
+                Assert.DoesNotContain("b.txt", Entries(dir))
+                Assert.All(Entries(dir), Sub(n) Assert.Equal(-1, n.IndexOfAny("""*:<>?\|".ToCharArray())))
             End Sub)
     End Sub
 

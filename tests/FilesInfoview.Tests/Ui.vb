@@ -180,7 +180,7 @@ Friend Module Ui
         Raise(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
     End Sub
 
-    Private Sub Raise(control As Control, method As String, args As EventArgs)
+    Public Sub Raise(control As Control, method As String, args As EventArgs)
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {args})
     End Sub
 
@@ -190,6 +190,29 @@ Friend Module Ui
             list.SetItemChecked(list.Items.IndexOf(name), True)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Runs body with this thread's CAP_DAC_OVERRIDE and CAP_DAC_READ_SEARCH lowered, so that a
+    ''' test run as root is refused what chmod 000 locks, as a user is.
+    ''' </summary>
+    Public Sub Unprivileged(body As Action)
+        Dim header = {&H20080522, 0}
+        Dim caps(5) As Integer
+        capget(header, caps)
+        Dim effective = caps(0)
+        caps(0) = effective And Not 6
+        capset(header, caps)
+        Try
+            body()
+        Finally
+            caps(0) = effective
+            capset(header, caps)
+        End Try
+    End Sub
+
+    Private Declare Function capget Lib "libc" (header() As Integer, caps() As Integer) As Integer
+    Private Declare Function capset Lib "libc" (header() As Integer, caps() As Integer) As Integer
+    Public Declare Function chmod Lib "libc" (path As String, mode As Integer) As Integer
 
     ''' <summary>Makes a file of this many bytes.</summary>
     Public Sub Sized(file As String, bytes As Long)
