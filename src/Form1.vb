@@ -260,17 +260,15 @@ Public Class Form1
         If FileList2.Items.Count > 0 Then
             If CheckBox1.Checked = True Then
                 On Error Resume Next
-                Dim Abc = True
                 For x = 0 To FileList2.Items.Count - 1
-                    FileList2.SetItemChecked(x, Abc)
+                    FileList2.SetItemChecked(x, True)
                 Next
             End If
             ' Unchecking the box also clears checks the user set by hand on single items.
             If CheckBox1.Checked = False Then
                 On Error Resume Next
-                Dim Abc2 = False
                 For x = 0 To FileList2.Items.Count - 1
-                    FileList2.SetItemChecked(x, Abc2)
+                    FileList2.SetItemChecked(x, False)
                 Next
             End If
         End If
@@ -357,16 +355,14 @@ Public Class Form1
         If FolderList2.Items.Count > 0 Then
             If CheckBox2.Checked = True Then
                 On Error Resume Next
-                Dim Abc = True
                 For x = 0 To FolderList2.Items.Count - 1
-                    FolderList2.SetItemChecked(x, Abc)
+                    FolderList2.SetItemChecked(x, True)
                 Next
             End If
             If CheckBox2.Checked = False Then
                 On Error Resume Next
-                Dim Abc2 = False
                 For x = 0 To FolderList2.Items.Count - 1
-                    FolderList2.SetItemChecked(x, Abc2)
+                    FolderList2.SetItemChecked(x, False)
                 Next
             End If
         End If

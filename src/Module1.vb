@@ -38,13 +38,6 @@ Module Module1
     Public PutFileName As String
     Public SizeDirFull As String
     Public SizeFileFull As String
-    Public DecimalNumber1 As String
-    Public DecimalNumber2 As String
-    Public DecimalNumber3 As String
-    Public DecimalNumber4 As String
-    Public DecimalNumber5 As String
-    Public DecimalNumber6 As String
-    Public DecimalNumber7 As String
     Public Path0 As String
     Public Path1 As String
     Public SearchText As String
@@ -69,7 +62,6 @@ Module Module1
 
     Public Function GetDrivers() As Integer
         Form1.DriversList.Items.Clear()
-        Dim driver As String
         Dim objDrive As DriveInfo
         ' DriveInfo.Name includes the trailing backslash, for example "C:\".
         Dim objDrives() As DriveInfo = DriveInfo.GetDrives()
@@ -99,7 +91,6 @@ Module Module1
         Else
 
             On Error Resume Next
-            Dim driver As String
             Dim objDirectory As DirectoryInfo
             Form1.FolderList.Items.Clear()
             Form1.HideFileList.Items.Clear()
@@ -123,7 +114,6 @@ Module Module1
         If (FormCopy.DriversList2.Text = "") Then
         Else
             On Error Resume Next
-            Dim driver As String
             Dim objDirectory As DirectoryInfo
             FormCopy.FolderList3.Items.Clear()
             objDirectory = New DirectoryInfo(DrivePachHDD2)
@@ -248,7 +238,6 @@ Module Module1
             Form1.FolderList2.Items.Clear()
             Form1.HideDirList.Items.Clear()
             Dim objDirectory As DirectoryInfo
-            Dim objDirectory2 As DirectoryInfo
 
             objDirectory = New DirectoryInfo(targetf)
 
@@ -285,7 +274,6 @@ Module Module1
             FormCopy.FolderList3.Items.Clear()
 
             Dim objDirectory As DirectoryInfo
-            Dim objDirectory2 As DirectoryInfo
 
             objDirectory = New DirectoryInfo(targetfNew)
 
@@ -640,7 +628,7 @@ Module Module1
         ' The counter starts one below the chosen value because it is raised before first use, so
         ' the first checked file gets the start number. With start 1, name "Photo", separator "-"
         ' and position 0, files become Photo-1.jpg, Photo-2.jpg. Position 1 gives 1-Photo.jpg.
-        Dim multiselect As Double = Convert.ToDouble(FormMultipleR.txtIndexStartAt.Value - 1)
+        Dim multiselect As Double = FormMultipleR.txtIndexStartAt.Value - 1
         Dim p As Integer
         For p = 0 To Form1.FileList2.Items.Count - 1
 
@@ -895,43 +883,37 @@ Module Module1
                         ' 5.00 MB), and anything larger shows GB.
                         If totalsize_of_dir <= 1048576 Then
                             SizeDirFull = (totalsize_of_dir / 1024)
-                            DecimalNumber1 = SizeDirFull
-                            SizeDirFull = FormatNumber(DecimalNumber1, 2)
+                            SizeDirFull = FormatNumber(SizeDirFull, 2)
                             Form1.Label5.Text = SizeDirFull & " KB"
 
                         End If
 
                         If totalsize_of_dir >= 1048577 And totalsize_of_dir <= 1073741824 Then
                             SizeDirFull = (totalsize_of_dir / 1048576)
-                            DecimalNumber1 = SizeDirFull
-                            SizeDirFull = FormatNumber(DecimalNumber1, 2)
+                            SizeDirFull = FormatNumber(SizeDirFull, 2)
                             Form1.Label5.Text = SizeDirFull & " MB"
 
                         End If
                         If totalsize_of_dir > 1073741824 Then
                             SizeDirFull = (totalsize_of_dir / 1073741824)
-                            DecimalNumber1 = SizeDirFull
-                            SizeDirFull = FormatNumber(DecimalNumber1, 2)
+                            SizeDirFull = FormatNumber(SizeDirFull, 2)
                             Form1.Label5.Text = SizeDirFull & " GB"
                         End If
                     ' Cases 1–3 force KB, MB or GB whatever the size, and take the unit text from
                     ' the selected SizeOption entry.
                     Case Is = 1
                         SizeDirFull = (totalsize_of_dir / 1024)
-                        DecimalNumber1 = SizeDirFull
-                        SizeDirFull = FormatNumber(DecimalNumber1, 2)
+                        SizeDirFull = FormatNumber(SizeDirFull, 2)
                         Form1.Label5.Text = SizeDirFull & " " & Form1.SizeOption.Text
 
                     Case Is = 2
                         SizeDirFull = (totalsize_of_dir / 1048576)
-                        DecimalNumber1 = SizeDirFull
-                        SizeDirFull = FormatNumber(DecimalNumber1, 2)
+                        SizeDirFull = FormatNumber(SizeDirFull, 2)
                         Form1.Label5.Text = SizeDirFull & " " & Form1.SizeOption.Text
 
                     Case Is = 3
                         SizeDirFull = (totalsize_of_dir / 1073741824)
-                        DecimalNumber1 = SizeDirFull
-                        SizeDirFull = FormatNumber(DecimalNumber1, 2)
+                        SizeDirFull = FormatNumber(SizeDirFull, 2)
                         Form1.Label5.Text = SizeDirFull & " " & Form1.SizeOption.Text
 
                 End Select
@@ -962,22 +944,19 @@ Module Module1
             ' so the later tests fail and only one unit is applied. Keep the small-to-large order.
             If SizeFileFull <= 1048576 Then
                 SizeFileFull = SizeFileFull / 1024
-                DecimalNumber7 = SizeFileFull
-                SizeFileFull = FormatNumber(DecimalNumber7, 2)
+                SizeFileFull = FormatNumber(SizeFileFull, 2)
                 Form3.LabelFileSize.Text = SizeFileFull & " KB"
 
             End If
             If SizeFileFull >= 1048577 And SizeFileFull <= 1073741824 Then
                 SizeFileFull = SizeFileFull / 1048576
-                DecimalNumber7 = SizeFileFull
-                SizeFileFull = FormatNumber(DecimalNumber7, 2)
+                SizeFileFull = FormatNumber(SizeFileFull, 2)
                 Form3.LabelFileSize.Text = SizeFileFull & " MB"
 
             End If
             If SizeFileFull > 1073741824 Then
                 SizeFileFull = SizeFileFull / 1073741824
-                DecimalNumber7 = SizeFileFull
-                SizeFileFull = FormatNumber(DecimalNumber7, 2)
+                SizeFileFull = FormatNumber(SizeFileFull, 2)
                 Form3.LabelFileSize.Text = SizeFileFull & " GB"
             End If
             Form3.LabelFileName.Text = Form1.FileList.Text
@@ -1119,22 +1098,17 @@ Module Module1
         Dim totalGB As String = (hddtotalsize / 1073741824)
 
 
-        DecimalNumber2 = hddPercent
-        hddPercent = FormatNumber(DecimalNumber2, 2)
-        DecimalNumber4 = usedGB
-        usedGB = FormatNumber(DecimalNumber4, 2)
-        DecimalNumber5 = freeGB
-        freeGB = FormatNumber(DecimalNumber5, 2)
-        DecimalNumber6 = totalGB
-        totalGB = FormatNumber(DecimalNumber6, 2)
+        hddPercent = FormatNumber(hddPercent, 2)
+        usedGB = FormatNumber(usedGB, 2)
+        freeGB = FormatNumber(freeGB, 2)
+        totalGB = FormatNumber(totalGB, 2)
 
         ' The formatted percentage text is converted to an Integer here, so 75.60 becomes 76.
         Form1.ProgressBar1.Value = hddPercent
         Form1.LabelUsedPercent.Text = hddPercent & " % ( " & usedGB & " GB )"
 
         hddPercentFree = hddfreespace * 100 / hddtotalsize
-        DecimalNumber3 = hddPercentFree
-        hddPercentFree = FormatNumber(DecimalNumber3, 2)
+        hddPercentFree = FormatNumber(hddPercentFree, 2)
 
         Form1.LabelFreePercent.Text = hddPercentFree & " % ( " & freeGB & " GB )"
 
