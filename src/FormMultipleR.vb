@@ -47,8 +47,7 @@ Public Class FormMultipleR
             comboSeprationI.Enabled = False
             MultipleRename()
         Else
-            ' 48 + 0 is an exclamation icon with only an OK button.
-            MsgBox("Няма зададено име!", 48 + 0, "PicsCopyManager")
+            MsgBox("Няма зададено име!", MsgBoxStyle.Exclamation, "PicsCopyManager")
             Return
         End If
     End Sub
