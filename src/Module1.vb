@@ -799,27 +799,27 @@ Module Module1
             GetRootDirList = ""
         End If
 
-        Dim User As String = "F&F Commander by John Doe - jdoe@mail.example" & vbNewLine & vbNewLine
-        User = User & "РАЗГЛЕЖДАНА ДИРЕКТОРИЯ (устройство) : " & targetf & vbNewLine
-        User = User & "Размер на директория: " & targetf & " " & Form1.Label5.Text & vbNewLine
-        User = User & Form1.Label01.Text & ".......... " & CountRootFolders & vbNewLine
-        User = User & "ПАПКИ   [ " & targetf & " ] ......... " & CountFolders & vbNewLine
-        User = User & "ФАЙЛОВЕ [ " & targetf & " ] ......... " & CountFiles & vbNewLine
-        User = User & Form1.Label04.Text & ".......... " & CountFiles & vbNewLine
-        User = User & "= = = = = = = = = = АКТУАЛНО КЪМ: " & actualtime & vbNewLine
-        User = User & vbNewLine
-        User = User & " ..........  СЪДЪРЖАНИЕ НА .:ПАПКИ & ФАЙЛОВЕ:. В " & targetf & vbNewLine
-        User = User & " = = = ПАПКИ = = = : " & vbNewLine
-        User = User & GetDirList & vbNewLine
-        User = User & " = = = ФАЙЛОВЕ = = = : " & vbNewLine
-        User = User & GetFileList
+        Dim Report As String = "F&F Commander by John Doe - jdoe@mail.example" & vbNewLine & vbNewLine
+        Report = Report & "РАЗГЛЕЖДАНА ДИРЕКТОРИЯ (устройство) : " & targetf & vbNewLine
+        Report = Report & "Размер на директория: " & targetf & " " & Form1.Label5.Text & vbNewLine
+        Report = Report & Form1.Label01.Text & ".......... " & CountRootFolders & vbNewLine
+        Report = Report & "ПАПКИ   [ " & targetf & " ] ......... " & CountFolders & vbNewLine
+        Report = Report & "ФАЙЛОВЕ [ " & targetf & " ] ......... " & CountFiles & vbNewLine
+        Report = Report & Form1.Label04.Text & ".......... " & CountFiles & vbNewLine
+        Report = Report & "= = = = = = = = = = АКТУАЛНО КЪМ: " & actualtime & vbNewLine
+        Report = Report & vbNewLine
+        Report = Report & " ..........  СЪДЪРЖАНИЕ НА .:ПАПКИ & ФАЙЛОВЕ:. В " & targetf & vbNewLine
+        Report = Report & " = = = ПАПКИ = = = : " & vbNewLine
+        Report = Report & GetDirList & vbNewLine
+        Report = Report & " = = = ФАЙЛОВЕ = = = : " & vbNewLine
+        Report = Report & GetFileList
 
         ' The folder must already exist, since StreamWriter does not create it. The same
         ' PutFileName on the same day gives the same path, and StreamWriter(path) overwrites that
         ' file.
         Dim FilePath As String = ("C:\F&F_commander\" & PutFileName & "--" & dateget2 & ".txt")
         Dim writer As New System.IO.StreamWriter(FilePath)
-        writer.WriteLine(User)
+        writer.WriteLine(Report)
         writer.Close()
 
         MsgBox("Файла е записан в C:\F&F_commander  !", MsgBoxStyle.Information, "F&F Commander")
